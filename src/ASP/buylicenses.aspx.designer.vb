@@ -6,46 +6,6 @@ Namespace ASP
 Public Class admin_licenses_buylicenses_aspx
     Inherits Global.admin_licenses_buylicenses
 
-    '''<summary>
-    '''litHead control.
-    '''</summary>
-    Protected WithEvents litHead As Global.System.Web.UI.WebControls.Literal
-
-    '''<summary>
-    '''Image1 control.
-    '''</summary>
-    Protected WithEvents Image1 As Global.System.Web.UI.WebControls.Image
-
-    '''<summary>
-    '''NoLicenses control.
-    '''</summary>
-    Protected WithEvents NoLicenses As Global.System.Web.UI.WebControls.TextBox
-
-    '''<summary>
-    '''UpgradeEnterprise control.
-    '''</summary>
-    Protected WithEvents UpgradeEnterprise As Global.System.Web.UI.WebControls.CheckBoxList
-
-    '''<summary>
-    '''BuyLicensesButton control.
-    '''</summary>
-    Protected WithEvents BuyLicensesButton As Global.System.Web.UI.WebControls.LinkButton
-
-    '''<summary>
-    '''CloseButton control.
-    '''</summary>
-    Protected WithEvents CloseButton As Global.System.Web.UI.WebControls.LinkButton
-
-    '''<summary>
-    '''RegistrationName control.
-    '''</summary>
-    Protected WithEvents RegistrationName As Global.System.Web.UI.WebControls.TextBox
-
-    '''<summary>
-    '''form1 control.
-    '''</summary>
-    Protected WithEvents form1 As Global.System.Web.UI.HtmlControls.HtmlForm
-
     Public Sub New()
         Me.AppRelativeVirtualPath = "~/admin/licenses/buylicenses.aspx"
     End Sub
