@@ -20,7 +20,7 @@
             function constructEmail()
             {
                 var params = {
-                    type: $('#PageControls').find("#<%=LicenseType.ClientID %> input.rcbInput").val(),
+                    type: $('#form1').find("#<%=LicenseType.ClientID %> input.rcbInput").val(),
                     licenses: $('#NoLicenses').val(),
                     name: $('#RegistrationName').val()
                 };

@@ -51,4 +51,23 @@ Public Class QuotePageTests
         Assert.Equal("Edited Name", page.Value("RegistrationName"))
     End Sub
 
+    <Fact>
+    Public Sub TheLinksScriptsFindTheChosenTypeAndCloseTheWindow()
+        Dim page = QuotePage.Open().Choose("Password Reset Portal")
+        Dim script = page.Html.DocumentNode.SelectSingleNode("//head/script[contains(., 'constructEmail')]").InnerText
+        ' constructEmail() reads $('#scope').find("#combo input.rcbInput"), #NoLicenses and #RegistrationName.
+        Dim lookup = Text.RegularExpressions.Regex.Match(script, "type: \$\('#(\w+)'\)\.find\(""#(\w+) input\.rcbInput""\)")
+        Assert.True(lookup.Success, script)
+        Dim typeInput = page.Element(lookup.Groups(1).Value)?.SelectSingleNode($".//*[@id='{lookup.Groups(2).Value}']//input[@class='rcbInput']")
+        Assert.Equal("Password Reset Portal", typeInput?.GetAttributeValue("value", ""))
+        Assert.Contains("licenses: $('#NoLicenses').val()", script)
+        Assert.Equal("input", page.Element("NoLicenses").Name)
+        Assert.Contains("name: $('#RegistrationName').val()", script)
+        Assert.Equal("input", page.Element("RegistrationName").Name)
+        Assert.Equal("location.href=constructEmail(); return false;", page.Element("BuyLicensesButton").GetAttributeValue("onclick", ""))
+
+        Assert.Matches("function Close_Window\(\) {\s*window.close\(\);", script)
+        Assert.StartsWith("Close_Window()", page.Element("CloseButton").GetAttributeValue("onclick", ""))
+    End Sub
+
 End Class

@@ -59,7 +59,7 @@ Public Class admin_licenses_buylicenses_aspx
             "            function constructEmail()" & vbCrLf &
             "            {" & vbCrLf &
             "                var params = {" & vbCrLf &
-            "                    type: $('#PageControls').find(""#")
+            "                    type: $('#form1').find(""#")
         writer.Write(DirectCast(LicenseType, Control).ClientID)
         writer.Write(" input.rcbInput"").val()," & vbCrLf &
             "                    licenses: $('#NoLicenses').val()," & vbCrLf &
