@@ -49,8 +49,8 @@ Public Class admin_licenses_buylicenses_aspx
     Private Function BuildRadCodeBlock1() As Telerik.Web.UI.RadCodeBlock
         Dim codeBlock As New Telerik.Web.UI.RadCodeBlock()
         RadCodeBlock1 = codeBlock
-        DirectCast(codeBlock, Control).ID = "RadCodeBlock1"
-        DirectCast(codeBlock, Control).SetRenderMethodDelegate(New RenderMethod(AddressOf RenderRadCodeBlock1))
+        codeBlock.ID = "RadCodeBlock1"
+        codeBlock.SetRenderMethodDelegate(New RenderMethod(AddressOf RenderRadCodeBlock1))
         Return codeBlock
     End Function
 
@@ -60,7 +60,7 @@ Public Class admin_licenses_buylicenses_aspx
             "            {" & vbCrLf &
             "                var params = {" & vbCrLf &
             "                    type: $('#form1').find(""#")
-        writer.Write(DirectCast(LicenseType, Control).ClientID)
+        writer.Write(LicenseType.ClientID)
         writer.Write(" input.rcbInput"").val()," & vbCrLf &
             "                    licenses: $('#NoLicenses').val()," & vbCrLf &
             "                    name: $('#RegistrationName').val()" & vbCrLf &
@@ -110,8 +110,8 @@ Public Class admin_licenses_buylicenses_aspx
     Private Function BuildRadScriptManager1() As Telerik.Web.UI.RadScriptManager
         Dim manager As New Telerik.Web.UI.RadScriptManager()
         RadScriptManager1 = manager
-        DirectCast(manager, Control).ID = "RadScriptManager1"
-        DirectCast(manager, ScriptManager).AsyncPostBackTimeout = 3600
+        manager.ID = "RadScriptManager1"
+        manager.AsyncPostBackTimeout = 3600
         Return manager
     End Function
 
@@ -160,7 +160,7 @@ Public Class admin_licenses_buylicenses_aspx
 
     Private Function BuildClientAccessLicensesItem() As Telerik.Web.UI.RadComboBoxItem
         Dim item As New Telerik.Web.UI.RadComboBoxItem()
-        DirectCast(item, Control).ApplyStyleSheetSkin(Me)
+        item.ApplyStyleSheetSkin(Me)
         item.Text = "Passwordstate Client Access Licenses"
         item.Value = "Passwordstate Client Access Licenses"
         Return item
@@ -168,7 +168,7 @@ Public Class admin_licenses_buylicenses_aspx
 
     Private Function BuildHighAvailabilityItem() As Telerik.Web.UI.RadComboBoxItem
         Dim item As New Telerik.Web.UI.RadComboBoxItem()
-        DirectCast(item, Control).ApplyStyleSheetSkin(Me)
+        item.ApplyStyleSheetSkin(Me)
         item.Text = "High Availability Module"
         item.Value = "High Availability Module"
         Return item
@@ -176,7 +176,7 @@ Public Class admin_licenses_buylicenses_aspx
 
     Private Function BuildPasswordResetPortalItem() As Telerik.Web.UI.RadComboBoxItem
         Dim item As New Telerik.Web.UI.RadComboBoxItem()
-        DirectCast(item, Control).ApplyStyleSheetSkin(Me)
+        item.ApplyStyleSheetSkin(Me)
         item.Text = "Password Reset Portal"
         item.Value = "Password Reset Portal"
         Return item
@@ -184,7 +184,7 @@ Public Class admin_licenses_buylicenses_aspx
 
     Private Function BuildRemoteSiteLocationsItem() As Telerik.Web.UI.RadComboBoxItem
         Dim item As New Telerik.Web.UI.RadComboBoxItem()
-        DirectCast(item, Control).ApplyStyleSheetSkin(Me)
+        item.ApplyStyleSheetSkin(Me)
         item.Text = "Remote Site Locations"
         item.Value = "Remote Site Locations"
         Return item
@@ -204,13 +204,12 @@ Public Class admin_licenses_buylicenses_aspx
     Private Function BuildLicenseType() As Telerik.Web.UI.RadComboBox
         Dim comboBox As New Telerik.Web.UI.RadComboBox()
         LicenseType = comboBox
-        DirectCast(comboBox, Control).ApplyStyleSheetSkin(Me)
-        DirectCast(comboBox, Control).ID = "LicenseType"
-        DirectCast(comboBox, Telerik.Web.UI.RadDataBoundControl).Skin = "Metro"
-        Dim comboWidth As New Unit(250.0R, UnitType.Pixel)
-        DirectCast(comboBox, Telerik.Web.UI.RadDataBoundControl).Width = comboWidth
+        comboBox.ApplyStyleSheetSkin(Me)
+        comboBox.ID = "LicenseType"
+        comboBox.Skin = "Metro"
+        comboBox.Width = Unit.Pixel(250)
         comboBox.AutoPostBack = True
-        DirectCast(comboBox, Telerik.Web.UI.ControlItemContainer).CausesValidation = False
+        comboBox.CausesValidation = False
         DirectCast(comboBox, IAttributeAccessor).SetAttribute("style", "padding-left: 3px;")
         BuildLicenseTypeItems(comboBox.Items)
         Return comboBox
@@ -235,8 +234,7 @@ Public Class admin_licenses_buylicenses_aspx
         NoLicenses = licensesBox
         licensesBox.ApplyStyleSheetSkin(Me)
         licensesBox.ID = "NoLicenses"
-        Dim boxWidth As New Unit(250.0R, UnitType.Pixel)
-        licensesBox.Width = boxWidth
+        licensesBox.Width = Unit.Pixel(250)
         Return licensesBox
     End Function
 
@@ -293,8 +291,8 @@ Public Class admin_licenses_buylicenses_aspx
     Private Function BuildMainPanel() As Telerik.Web.UI.RadAjaxPanel
         Dim panel As New Telerik.Web.UI.RadAjaxPanel()
         MainPanel = panel
-        DirectCast(panel, Control).ApplyStyleSheetSkin(Me)
-        DirectCast(panel, Control).ID = "MainPanel"
+        panel.ApplyStyleSheetSkin(Me)
+        panel.ID = "MainPanel"
         Dim contentOpening As LiteralControl
         Dim iconImage As Image
         Dim quoteIntro As LiteralControl
@@ -305,9 +303,8 @@ Public Class admin_licenses_buylicenses_aspx
         Dim upgradeList As CheckBoxList
         Dim contentClosing As LiteralControl
         Dim parser As IParserAccessor
-        Dim panelWidth As New Unit(100.0R, UnitType.Percentage)
-        DirectCast(panel, WebControl).Width = panelWidth
-        DirectCast(panel, WebControl).CssClass = "mainPanel"
+        panel.Width = Unit.Percentage(100)
+        panel.CssClass = "mainPanel"
         DirectCast(panel, IAttributeAccessor).SetAttribute("Style", "overflow: auto;")
         contentOpening = BuildContentOpening()
         parser = panel
