@@ -1,4 +1,4 @@
-' The page's jobs (../shared/JOBS.md), over HTTP through the site that host/start serves.
+' The Request a Quote page, over HTTP through the site that host/start serves.
 Public Class QuotePageTests
 
     <Fact>
